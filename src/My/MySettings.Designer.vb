@@ -43,4 +43,14 @@ Namespace My
             End Get
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
+    Friend Module MySettingsProperty
+        
+        Friend ReadOnly Property Settings() As Global.IXRORIO.My.MySettings
+            Get
+                Return Global.IXRORIO.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
