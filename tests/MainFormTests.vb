@@ -42,4 +42,33 @@ Public Class MainFormTests
         Assert.True(form.IsDisposed)
     End Sub
 
+    <Fact>
+    Public Sub ExamplesFillCodeAndDescriptionAndMoveTheCheck()
+        ' The program looks for the examples beside itself; a test run starts from the test host.
+        Dim shipped = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "examples")
+        Dim folder = IO.Path.Combine(Application.StartupPath, "examples")
+        IO.Directory.CreateDirectory(folder)
+        For Each name In {"ex2.aspx.vb", "desc2.txt", "ex5.aspx.vb", "desc5.txt"}
+            IO.File.Copy(IO.Path.Combine(shipped, name), IO.Path.Combine(folder, name), True)
+        Next
+        Try
+            RunProgram(Sub(f)
+                           Dim items = f.tsbExamples.DropDownItems.Cast(Of ToolStripMenuItem).ToArray()
+                           For Each n In {2, 5}
+                               items(n - 1).PerformClick()
+                               Assert.Equal(IO.File.ReadAllText(IO.Path.Combine(shipped, "ex" & n & ".aspx.vb")), f.rtfCode.Text)
+                               Assert.Equal(IO.File.ReadAllText(IO.Path.Combine(shipped, "desc" & n & ".txt")), f.txtDesc.Text)
+                               Assert.Equal({n}, Enumerable.Range(1, 8).Where(Function(i) items(i - 1).Checked))
+                           Next
+                           ' Example 7's files are not there: its tabs stay empty.
+                           items(6).PerformClick()
+                           Assert.Equal("", f.rtfCode.Text & f.txtDesc.Text)
+                           Assert.Equal({7}, Enumerable.Range(1, 8).Where(Function(i) items(i - 1).Checked))
+                           f.Close()
+                       End Sub)
+        Finally
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
 End Class
