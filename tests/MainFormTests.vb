@@ -71,4 +71,72 @@ Public Class MainFormTests
         End Try
     End Sub
 
+    ' Answers the next dialog that the program shows over its main form, from a timer, since
+    ' the dialog holds the program until it closes.
+    Private Shared Sub Answer(act As Action(Of Form))
+        Dim timer As New Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(d) d.Visible AndAlso d.Modal)
+                                   If dialog IsNot Nothing Then
+                                       timer.Stop()
+                                       act(dialog)
+                                   End If
+                               End Sub
+        timer.Start()
+    End Sub
+
+    <Fact>
+    Public Sub CopyDllCopiesOnceThenReportsAndCancelCopiesNothing()
+        Dim stub = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebGantt.dll")
+        Dim source = IO.Path.Combine(Application.StartupPath, "WebGantt.dll")
+        Dim target = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.File.Copy(stub, source, True)
+        IO.Directory.CreateDirectory(target)
+        Try
+            RunProgram(Sub(f)
+                           f.FolderDialog.SelectedPath = target
+                           Answer(Sub(d) d.CancelButton.PerformClick())
+                           f.tsbCopy.PerformClick()
+                           Assert.Empty(IO.Directory.GetFiles(target))
+
+                           Answer(Sub(d) d.AcceptButton.PerformClick())
+                           f.tsbCopy.PerformClick()
+                           Dim copied = IO.Path.Combine(target, "WebGantt.dll")
+                           Assert.Equal(IO.File.ReadAllBytes(stub), IO.File.ReadAllBytes(copied))
+
+                           ' The second copy finds the file there, says so and leaves it.
+                           IO.File.WriteAllText(copied, "first copy")
+                           Dim caption As String = Nothing
+                           Answer(Sub(d)
+                                      Answer(Sub(m)
+                                                 caption = m.Text
+                                                 m.Close()
+                                             End Sub)
+                                      d.AcceptButton.PerformClick()
+                                  End Sub)
+                           f.tsbCopy.PerformClick()
+                           Assert.Equal("Copy DLL", caption)
+                           Assert.Equal("first copy", IO.File.ReadAllText(copied))
+                           f.Close()
+                       End Sub)
+        Finally
+            IO.File.Delete(source)
+            IO.Directory.Delete(target, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub HelpStartsTheHelpFileBesideTheProgram()
+        Dim help = IO.Path.Combine(Application.StartupPath, "WebGanttNET.chm")
+        IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "WebGanttNET.chm"), help, True)
+        Try
+            RunProgram(Sub(f)
+                           f.tsbHelp.PerformClick()
+                           f.Close()
+                       End Sub)
+        Finally
+            IO.File.Delete(help)
+        End Try
+    End Sub
+
 End Class
