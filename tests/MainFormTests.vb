@@ -6,7 +6,7 @@ Public Class MainFormTests
     ' Runs the program as it starts, through My.MyApplication, and hands its main form to check
     ' once it shows; Run returns when the program ends. A failed check closes the form and is
     ' raised here.
-    Friend Shared Sub RunProgram(check As Action(Of IXRORIO.MainForm))
+    Private Shared Sub RunProgram(check As Action(Of IXRORIO.MainForm))
         Dim failure As Exception = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
