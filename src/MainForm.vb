@@ -29,13 +29,13 @@ Public Class MainForm
         ' 3 these are ex3.aspx.vb, desc3.txt and chart3.htm in the examples folder under the
         ' startup path.
         If My.Computer.FileSystem.FileExists(strPath) = True Then
-            rtfCode.Text = My.Computer.FileSystem.OpenTextFileReader(strPath).ReadToEnd()
+            rtfCode.Text = My.Computer.FileSystem.ReadAllText(strPath)
         End If
 
         ' set the description
         strPath = Application.StartupPath & "\examples\desc" & strExample & ".txt"
         If My.Computer.FileSystem.FileExists(strPath) = True Then
-            txtDesc.Text = My.Computer.FileSystem.OpenTextFileReader(strPath).ReadToEnd()
+            txtDesc.Text = My.Computer.FileSystem.ReadAllText(strPath)
         End If
 
         ' set the chart

@@ -59,6 +59,10 @@ Public Class MainFormTests
                                Assert.Equal(IO.File.ReadAllText(IO.Path.Combine(shipped, "ex" & n & ".aspx.vb")), f.rtfCode.Text)
                                Assert.Equal(IO.File.ReadAllText(IO.Path.Combine(shipped, "desc" & n & ".txt")), f.txtDesc.Text)
                                Assert.Equal({n}, Enumerable.Range(1, 8).Where(Function(i) items(i - 1).Checked))
+                               ' The files are closed once read: nothing holds them open.
+                               For Each name In {"ex" & n & ".aspx.vb", "desc" & n & ".txt"}
+                                   IO.File.Open(IO.Path.Combine(folder, name), IO.FileMode.Open, IO.FileAccess.ReadWrite, IO.FileShare.None).Dispose()
+                               Next
                            Next
                            ' Example 7's files are not there: its tabs stay empty.
                            items(6).PerformClick()
